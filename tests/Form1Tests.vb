@@ -1,0 +1,81 @@
+' Forms share one display, so the tests run one after another.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+Public Class Form1Tests
+    ' A 60 x 40 picture: the left half red, the right half blue.
+    Private Shared Function MakeImageFile() As String
+        Dim path As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".png")
+        Using bmp As New Bitmap(60, 40)
+            For y As Integer = 0 To 39
+                For x As Integer = 0 To 59
+                    bmp.SetPixel(x, y, If(x < 30, Color.Red, Color.Blue))
+                Next
+            Next
+            bmp.Save(path, Imaging.ImageFormat.Png)
+        End Using
+        Return path
+    End Function
+
+    Private Shared Function FileDrop(ByVal path As String) As DragEventArgs
+        Return New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {path}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
+    End Function
+
+    Private Shared Function ShownFormWithDrop(ByVal path As String) As Global.zenreVex.Form1
+        Dim form As New Global.zenreVex.Form1
+        form.Show()
+        DirectCast(form.PictureOrg, IDropTarget).OnDragDrop(FileDrop(path))
+        Return form
+    End Function
+
+    <Fact>
+    Public Sub DroppedFileIsShownWithItsPath()
+        Dim path As String = MakeImageFile()
+        Using form As New Global.zenreVex.Form1
+            form.Show()
+            form.PictureArt.Image = New Bitmap(1, 1)
+            Dim target As IDropTarget = form.PictureOrg
+
+            Dim enter As DragEventArgs = FileDrop(path)
+            target.OnDragEnter(enter)
+            Assert.Equal(DragDropEffects.Copy, enter.Effect)
+            Dim text As New DragEventArgs(New DataObject(DataFormats.Text, "abc"), 0, 0, 0, DragDropEffects.All, DragDropEffects.Copy)
+            target.OnDragEnter(text)
+            Assert.Equal(DragDropEffects.None, text.Effect)
+
+            target.OnDragDrop(FileDrop(path))
+            Assert.Equal(New Size(60, 40), form.PictureOrg.Image.Size)
+            Assert.Equal(path, form.TextBox1.Text)
+            Assert.Null(form.PictureArt.Image)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClickSavesBeadImageBesideTheSource()
+        Dim path As String = MakeImageFile()
+        Dim saved As String = path.Substring(0, path.Length - 4) & "pnt.png"
+        Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
+            form.XCNT.Text = "3"
+            form.YCNT.Text = "2"
+            form.BtnMakeArtImage.PerformClick()
+
+            Assert.NotNull(form.PictureArt.Image)
+            Using art As New Bitmap(saved)
+                Assert.Equal(New Size(60, 40), art.Size)
+                ' Cells are 20 x 20; the middle cell's top-left pixel is red though its centre is blue.
+                Assert.Equal(Color.Red.ToArgb(), art.GetPixel(30, 10).ToArgb())
+                Assert.Equal(Color.Blue.ToArgb(), art.GetPixel(50, 30).ToArgb())
+                Assert.Equal(0, art.GetPixel(40, 20).A)
+            End Using
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ClickWithEmptyCountSavesNothing()
+        Dim path As String = MakeImageFile()
+        Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
+            form.XCNT.Text = ""
+            form.BtnMakeArtImage.PerformClick()
+            Assert.False(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
+        End Using
+    End Sub
+End Class
