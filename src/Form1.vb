@@ -22,15 +22,20 @@ Public Class Form1
     End Sub
 
     Private Sub PictureOrg_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureOrg.DragDrop
+        On Error GoTo L0
         ' Only the first dropped file is used.
         imageFile = CType(e.Data.GetData(DataFormats.FileDrop), String())(0)
+
+        ' A file that is not an image jumps to L0, leaving the picture and its save name as they were.
+        PictureOrg.Image = Image.FromFile(imageFile)
 
         ' Drops the last four characters, so "photo.jpg" becomes "photopnt.png".
         saveImageFile = imageFile.Substring(0, imageFile.Length - 4) & "pnt.png"
 
-        PictureOrg.Image = Image.FromFile(imageFile)
         TextBox1.Text = imageFile
         PictureArt.Image = Nothing 'a-to wa kesu
+        Exit Sub
+L0:
     End Sub
 
     Private Sub PictureOrg_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles PictureOrg.DragEnter

@@ -46,6 +46,17 @@ Public Class Form1Tests
             Assert.Equal(New Size(60, 40), form.PictureOrg.Image.Size)
             Assert.Equal(path, form.TextBox1.Text)
             Assert.Null(form.PictureArt.Image)
+
+            ' A file that is not an image changes nothing: the beads still go beside the picture.
+            Dim notes As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".txt")
+            IO.File.WriteAllText(notes, "not an image")
+            target.OnDragDrop(FileDrop(notes))
+            Assert.Equal(path, form.TextBox1.Text)
+            form.XCNT.Text = "3"
+            form.YCNT.Text = "2"
+            form.BtnMakeArtImage.PerformClick()
+            Assert.True(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
+            Assert.False(IO.File.Exists(notes.Substring(0, notes.Length - 4) & "pnt.png"))
         End Using
     End Sub
 
