@@ -27,7 +27,9 @@ Public Class Form1
         imageFile = CType(e.Data.GetData(DataFormats.FileDrop), String())(0)
 
         ' A file that is not an image jumps to L0, leaving the picture and its save name as they were.
+        Dim oldImage As Image = PictureOrg.Image
         PictureOrg.Image = Image.FromFile(imageFile)
+        If oldImage IsNot Nothing Then oldImage.Dispose() ' frees the file that it was read from
 
         ' Drops the last four characters, so "photo.jpg" becomes "photopnt.png".
         saveImageFile = imageFile.Substring(0, imageFile.Length - 4) & "pnt.png"
