@@ -137,8 +137,11 @@ L0:
 
         ' Dividing with / gives a Double that is rounded to Integer, so 1000 px across 30 cells
         ' gives 33 px. A count of 0 overflows here and jumps to L0, so nothing is drawn or saved.
+        ' A count of twice the size or more rounds to a step of 0, which the loops below would
+        ' never get past, so it draws and saves nothing too.
         xStep = w / xcounts
         yStep = h / ycounts
+        If xStep = 0 Or yStep = 0 Then Exit Sub
         dt.Width = xStep - 1
         dt.Height = yStep - 1
 

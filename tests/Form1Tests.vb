@@ -81,12 +81,23 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub ClickWithEmptyCountSavesNothing()
+    Public Sub ClickWithEmptyOrTooLargeCountSavesNothing()
         Dim path As String = MakeImageFile()
-        Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
-            form.XCNT.Text = ""
-            form.BtnMakeArtImage.PerformClick()
-            Assert.False(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
-        End Using
+        ' The clicks run on their own thread, so that one that never ends fails the test.
+        Dim clicks As New Threading.Thread(
+            Sub()
+                Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
+                    form.XCNT.Text = ""
+                    form.BtnMakeArtImage.PerformClick()
+                    ' 40 px in 100 rows rounds to a step of 0.
+                    form.XCNT.Text = "3"
+                    form.YCNT.Text = "100"
+                    form.BtnMakeArtImage.PerformClick()
+                End Using
+            End Sub)
+        clicks.IsBackground = True
+        clicks.Start()
+        Assert.True(clicks.Join(10000))
+        Assert.False(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
     End Sub
 End Class
