@@ -83,8 +83,8 @@ Public Class Form1Tests
     <Fact>
     Public Sub ClickWithEmptyOrTooLargeCountSavesNothing()
         Dim path As String = MakeImageFile()
-        ' The clicks run on their own thread, so that one that never ends fails the test.
-        Dim clicks As New Threading.Thread(
+        ' The clicks run as a task, so that one that never ends fails the test, and one that throws too.
+        Dim clicks As Threading.Tasks.Task = Threading.Tasks.Task.Run(
             Sub()
                 Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
                     form.XCNT.Text = ""
@@ -95,9 +95,7 @@ Public Class Form1Tests
                     form.BtnMakeArtImage.PerformClick()
                 End Using
             End Sub)
-        clicks.IsBackground = True
-        clicks.Start()
-        Assert.True(clicks.Join(10000))
+        Assert.True(clicks.Wait(10000))
         Assert.False(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
     End Sub
 End Class
