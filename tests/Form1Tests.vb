@@ -20,6 +20,11 @@ Public Class Form1Tests
         Return New DragEventArgs(New DataObject(DataFormats.FileDrop, New String() {path}), 0, 0, 0, DragDropEffects.All, DragDropEffects.None)
     End Function
 
+    ' Where the program saves the beads of the picture at path.
+    Private Shared Function BeadFile(ByVal path As String) As String
+        Return path.Substring(0, path.Length - 4) & "pnt.png"
+    End Function
+
     Private Shared Function ShownFormWithDrop(ByVal path As String) As Global.zenreVex.Form1
         Dim form As New Global.zenreVex.Form1
         form.Show()
@@ -55,15 +60,15 @@ Public Class Form1Tests
             form.XCNT.Text = "3"
             form.YCNT.Text = "2"
             form.BtnMakeArtImage.PerformClick()
-            Assert.True(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
-            Assert.False(IO.File.Exists(notes.Substring(0, notes.Length - 4) & "pnt.png"))
+            Assert.True(IO.File.Exists(BeadFile(path)))
+            Assert.False(IO.File.Exists(BeadFile(notes)))
         End Using
     End Sub
 
     <Fact>
     Public Sub ClickSavesBeadImageBesideTheSource()
         Dim path As String = MakeImageFile()
-        Dim saved As String = path.Substring(0, path.Length - 4) & "pnt.png"
+        Dim saved As String = BeadFile(path)
         Using form As Global.zenreVex.Form1 = ShownFormWithDrop(path)
             form.XCNT.Text = "3"
             form.YCNT.Text = "2"
@@ -96,6 +101,6 @@ Public Class Form1Tests
                 End Using
             End Sub)
         Assert.True(clicks.Wait(10000))
-        Assert.False(IO.File.Exists(path.Substring(0, path.Length - 4) & "pnt.png"))
+        Assert.False(IO.File.Exists(BeadFile(path)))
     End Sub
 End Class
