@@ -4,7 +4,7 @@ Public Class Form1
     Dim artType As Integer = 0 'あーとのタイプ　まる、楕円・・・
     Dim countX As Integer = 30 'あーと　異軸方向サイズ分割
     Dim countY As Integer = 40 'あーと　異軸方向サイズ分割
-    Dim xtep As Integer
+    Dim xstep As Integer
     Dim ystep As Integer
     Dim artImageDone As Integer = 0 'あーととの作成完了した
 
