@@ -70,10 +70,10 @@ L0:
         artImageDone = 0
         ' Only case 0 draws anything.
         Select Case artType
-            Case 0  ' MAru 
+            Case 0  ' Maru 
                 MakeCircleImage(xcounts, ycounts)
-            Case 1  ' elLipse
-                MakeElLipseImage(xcounts, ycounts)
+            Case 1  ' Ellipse
+                MakeEllipseImage(xcounts, ycounts)
             Case 2  ' RoundRectangle 
                 MakeRoundRectangleImage(xcounts, ycounts)
             Case 3  ' Rectangle
@@ -185,7 +185,7 @@ L0:
 
 L0:
     End Sub
-    Private Sub MakeElLipseImage(ByVal xcounts As Integer, ByVal ycounts As Integer) 'artImage Make(まるーら)
+    Private Sub MakeEllipseImage(ByVal xcounts As Integer, ByVal ycounts As Integer) 'artImage Make(まるーら)
         On Error GoTo L0
 
         Exit Sub
